@@ -57,6 +57,7 @@ Public Class Common
     Public Shared InData() As UInt16
     Public Shared ReadContrName As Boolean = False
     Public ContrMonitorName, ContrVer As String
+    Public Shared ContrMonitorSofVersion, ContrMonitorSofVersionDate, ContrMonitorHardVersion As String
     Public Shared debugFlag As Boolean = True
     Public Shared debugLogFile As Boolean = True
     Public Shared debugException As Boolean = True
@@ -118,6 +119,7 @@ Public Class Common
         Public WriteLangString As Boolean
         Public ReadUcode As Boolean
         Public isOpen As Boolean
+        Public OnCommunicationSet As Boolean
     End Structure
 
     Public Overridable Sub LoadTree(ByRef TV As TreeView)

@@ -130,7 +130,7 @@ Public Class BigConfig
                 Return False
 
             End If
-            ProgressBar.Value = BarValue + CInt(i * AvgPer)
+            Common.ProgressBar.Value = BarValue + CInt(i * AvgPer)
 NexttoWrite:
         Next
         Return True

@@ -19,11 +19,6 @@ Module Define_HAT360
     ''' 20 elements, matching CompanyJZ.总数 = 20.
     ''' </summary>
     Public JZSJData(20 - 1) As UShort
-    ''' <summary>
-    ''' No bounds are given here, so this stays Nothing until it is sized or assigned.
-    ''' </summary>
-    Public InData() As UShort
-    Public Tmr_Rxd_Flag As Boolean
     Public ReadValueFlag As Boolean = False
 
     Public Curve_Type As Byte

@@ -51,13 +51,13 @@ Public Class Frm_ACDelay
 
     Private Sub Linguister()
         ' Any other language falls back to English.
-        If SmartGen.Common.Language = SmartGen.Common._Language.chinese Then
+        If SmartGen.Common.Language = SmartGen.Common._Language.简体中文 Then
             Me.GroupBox1.Text = "交流电延时"
             EditConfig_1.CName = "S1电压正常延时"
             EditConfig_2.CName = "S1电压异常延时"
             EditConfig_3.CName = "S2电压正常延时"
             EditConfig_4.CName = "S2电压异常延时"
-        ElseIf SmartGen.Common.Language = SmartGen.Common._Language.traditional Then
+        ElseIf SmartGen.Common.Language = SmartGen.Common._Language.繁体中文 Then
             Me.GroupBox1.Text = "交流電延時"
             EditConfig_1.CName = "S1電壓正常延時"
             EditConfig_2.CName = "S1電壓异常延時"

@@ -49,7 +49,7 @@ Public Class Frm_ACFreq
     End Sub
     Private Sub Linguister()
         ' Any language other than these two falls back to English.
-        If Language = _Language.CHINESE Then
+        If Language = _Language.简体中文 Then
             Me.GroupBox1.Text = "交流电频率"
             Me.EditConfig_1.CName = "额定频率"
             Me.CheckBox1.Text = "过频设置"
@@ -59,7 +59,7 @@ Public Class Frm_ACFreq
             Me.EditConfig_4.CName = "设置值"
             Me.EditConfig_5.CName = "返回值"
 
-        ElseIf Language = _Language.TAIWAN Then
+        ElseIf Language = _Language.繁体中文 Then
             Me.GroupBox1.Text = "交流電頻率"
             Me.EditConfig_1.CName = "額定頻率"
             Me.CheckBox1.Text = "過頻設置"

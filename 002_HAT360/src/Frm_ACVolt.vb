@@ -59,7 +59,7 @@ Public Class Frm_ACVolt
 
     Private Sub Linguister() '多语言配置函数
         ' Any language other than these two falls through to English.
-        If Common.Language = Common._Language.language_初始 Then
+        If Common.Language = Common._Language.简体中文 Then
             '交流电压
             GroupBox1.Text = "交流电压"
             EditConfig_1.CName = "额定电压"
@@ -70,7 +70,7 @@ Public Class Frm_ACVolt
             CheckBox2.Text = "电压过低设置"
             EditConfig_4.CName = "设置值"
             EditConfig_5.CName = "返回值"
-        ElseIf Common.Language = Common._Language.language_Chinese_Hant Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             '繁体
             '交流電壓
             GroupBox1.Text = "交流電壓"

@@ -82,7 +82,7 @@ Public Class Frm_ATS
 
     Private Sub Linguister()
         ' Any language other than CN or TW falls through to English.
-        If Language = _Language.CN Then
+        If Language = _Language.简体中文 Then
             GroupBox2.Text = "基本设置"
             Label1.Text = "开关类型"
             Label2.Text = "强制分断动作"
@@ -101,7 +101,7 @@ Public Class Frm_ATS
             EditConfig_6.CName = "开关交流供电上限"
             EditConfig_7.CName = "开关交流供电下限"
             CheckBox5.Text = "无分闸转换使能"
-        ElseIf Language = _Language.TW Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox2.Text = "基本設置"
             Label1.Text = "開關類型"
             Label2.Text = "强制分斷動作"

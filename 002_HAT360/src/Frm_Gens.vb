@@ -48,14 +48,14 @@ Public Class Frm_Gens
     Private Sub Linguister()
 
         '//中文
-        If SmartGen.Common.Language = SmartGen.Common._Language.zh_CN Then
+        If SmartGen.Common.Language = SmartGen.Common._Language.简体中文 Then
 
             GroupBox1.Text = "基本设置"
             EditConfig_1.CName = "开机延时时间"
             EditConfig_2.CName = "停机延时时间"
 
             '//繁体
-        ElseIf SmartGen.Common.Language = SmartGen.Common._Language.zh_HK Then
+        ElseIf SmartGen.Common.Language = SmartGen.Common._Language.繁体中文 Then
 
             GroupBox1.Text = "基本設置"
             EditConfig_1.CName = "開機延時時間"

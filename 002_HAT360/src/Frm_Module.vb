@@ -47,7 +47,7 @@ Public Class Frm_Module
     End Sub
 
     Private Sub Linguister()
-        If SmartGen.Common.Language = SmartGen.Common._Language.Chinese Then
+        If SmartGen.Common.Language = SmartGen.Common._Language.简体中文 Then
             GroupBox7.Text = "模块选项"
             Label1.Text = "模块上电模式"
             Me.EditConfig_1.CName = "模块地址"
@@ -55,7 +55,7 @@ Public Class Frm_Module
             Label3.Text = "语言选择"
             CheckBox1.Text = "密码设置"
 
-        ElseIf SmartGen.Common.Language = SmartGen.Common._Language.Taiwan Then
+        ElseIf SmartGen.Common.Language = SmartGen.Common._Language.繁体中文 Then
             GroupBox7.Text = "模塊選項"
             Label1.Text = "模塊上電模式"
             Me.EditConfig_1.CName = "模塊地址"

@@ -19,7 +19,7 @@ Public Class HAT360
         ' text is translated.
         TV.Nodes.Clear()
         Select Case Common.Language
-            Case _Language.中文
+            Case _Language.简体中文
                 TV.Nodes.Add("Config", "模块配置")
                 With TV.Nodes("Config").Nodes
                     .Add("ACSet", "交流选项")
@@ -45,7 +45,7 @@ Public Class HAT360
                     .Add("TimeAdjust", "通信设置")
                 End With
 
-            Case _Language.繁體中文
+            Case _Language.繁体中文
                 TV.Nodes.Add("Config", "模塊配置")
                 With TV.Nodes("Config").Nodes
                     .Add("ACSet", "交流選項")

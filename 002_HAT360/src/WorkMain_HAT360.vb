@@ -52,7 +52,7 @@ Module WorkMain_HAT360
                 SmartGen.Common.ComCmd.ClrEventLog = False
                 SmartGen.Common.ComCmd.WriteLangString = False
 
-                SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.AT_NONE
+                SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.无报警
                 SmartGen.Common.ProgressBar.Visible = False
                 SmartGen.Common.ProgressBar.Value = 0
                 ' Com_Refresh is raised only while Com_Err is False.
@@ -82,11 +82,11 @@ Module WorkMain_HAT360
 
                 '报警类型
                 If SmartGen.Common.BitByteN(BitData(0), 2) Then
-                    SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.AT_WARNING
+                    SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.警告报警
                 ElseIf SmartGen.Common.BitByteN(BitData(0), 1) Then
-                    SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.AT_STOP
+                    SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.停机报警
                 Else
-                    SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.AT_NONE
+                    SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.无报警
                 End If
 
                 '读取记步数据
