@@ -81,7 +81,7 @@ Public Class Frm_ATS
     End Sub
 
     Private Sub Linguister()
-        ' Any language other than CN or TW falls through to English.
+        ' Any language other than Simplified or Traditional Chinese falls through to English.
         If Language = _Language.简体中文 Then
             GroupBox2.Text = "基本设置"
             Label1.Text = "开关类型"

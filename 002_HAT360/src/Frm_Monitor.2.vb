@@ -389,5 +389,175 @@ Partial Public Class Frm_Monitor
 
     End Sub
 
+    Private Sub Linguister()
+        Dim faults() As String
+        If Language = _Language.简体中文 Then
+            GroupBox10.Text = "运行状态"
+            GroupBox8.Text = "报警信息"
+            GroupBox2.Text = "S1状态"
+            GroupBox1.Text = "S2状态"
+            GroupBox3.Text = "输入口状态"
+            GroupBox7.Text = "输出口状态"
+            GroupBox9.Text = "模块信息"
+            faults = {"电压过高", "电压过低", "缺相", "逆相序", "频率过高", "频率过低", "合闸失败", "分闸失败"}
+            Label19.Text = "锁定主用"
+            Label27.Text = "强制分断状态"
+            Label21.Text = "S1合闸控制输出"
+            Label22.Text = "S1分闸控制输出"
+            Label23.Text = "S2合闸控制输出"
+            Label24.Text = "S2分闸控制输出"
+            Label28.Text = "发电机组开机输出"
+            Label9.Text = "LONO输出"
+            BtnA_1.Text = "开"
+            BtnB_1.Text = "关"
+            Label77.Text = "模块型号"
+            Label76.Text = "软件版本"
+            Label53.Text = "发布日期"
+            Label20.Text = "硬件版本"
+        ElseIf Language = _Language.繁体中文 Then
+            GroupBox10.Text = "運行狀態"
+            GroupBox8.Text = "報警信息"
+            GroupBox2.Text = "S1狀態"
+            GroupBox1.Text = "S2狀態"
+            GroupBox3.Text = "輸入口狀態"
+            GroupBox7.Text = "輸出口狀態"
+            GroupBox9.Text = "模塊信息"
+            faults = {"電壓過高", "電壓過低", "缺相", "逆相序", "頻率過高", "頻率過低", "合閘失敗", "分閘失敗"}
+            Label19.Text = "鎖定主用"
+            Label27.Text = "强制分斷狀態"
+            Label21.Text = "S1合閘控制輸出"
+            Label22.Text = "S1分閘控制輸出"
+            Label23.Text = "S2合閘控制輸出"
+            Label24.Text = "S2分閘控制輸出"
+            Label28.Text = "發電機組開機輸出"
+            Label9.Text = "LONO輸出"
+            BtnA_1.Text = "開"
+            BtnB_1.Text = "關"
+            Label77.Text = "模塊型號"
+            Label76.Text = "軟件版本"
+            Label53.Text = "發佈日期"
+            Label20.Text = "硬件版本"
+        Else
+            GroupBox10.Text = "Status"
+            GroupBox8.Text = "Alarms"
+            GroupBox2.Text = "S1 Status"
+            GroupBox1.Text = "S2 Status"
+            GroupBox3.Text = "Inputs"
+            GroupBox7.Text = "Outputs"
+            GroupBox9.Text = "Module Info"
+            faults = {"Over Volt", "Under Volt", "Loss of Phase", "Phase SeqWrong", "Over Freq", "Under Freq", "Close Fail", "Open Fail"}
+            Label19.Text = "Master Locked"
+            Label27.Text = "Forced Open Status"
+            Label21.Text = "S1 Close Output"
+            Label22.Text = "S1 Open Output"
+            Label23.Text = "S2 Close Output"
+            Label24.Text = "S2 Open Output"
+            Label28.Text = "Genset Start Output"
+            Label9.Text = "LO/NO Output"
+            BtnA_1.Text = "On"
+            BtnB_1.Text = "Off"
+            Label77.Text = "Module"
+            Label76.Text = "Software Version"
+            Label53.Text = "Release Date"
+            Label20.Text = "Hardware Version"
+        End If
+        ' S1 and S2 show the same faults in the same order.
+        Dim s1() As Label = {Label1, Label2, Label3, Label4, Label5, Label6, Label7, Label8}
+        Dim s2() As Label = {Label56, Label11, Label55, Label16, Label12, Label15, Label13, Label14}
+        For i As Integer = 0 To faults.Length - 1
+            s1(i).Text = faults(i)
+            s2(i).Text = faults(i)
+        Next
+        Label17.Text = GetStr(UseStr.自动)
+        Label18.Text = GetStr(UseStr.手动)
+        Label25.Text = GetStr(UseStr.S1开关合闸状态)
+        Label26.Text = GetStr(UseStr.S2开关合闸状态)
+        Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+        Label10.Text = GetStr(UseStr.故障报警) & "(0)"
+        Button11.Text = GetStr(UseStr.S1合闸)
+        Button12.Text = GetStr(UseStr.S1分闸)
+        Button21.Text = GetStr(UseStr.S2合闸)
+        Button14.Text = GetStr(UseStr.S2分闸)
+        ButtonM1.Text = GetStr(UseStr.S1主用)
+        ButtonM2.Text = GetStr(UseStr.S2主用)
+        ButtonMO.Text = GetStr(UseStr.手动) & " / " & GetStr(UseStr.自动)
+        ButtonG1Start.Text = GetStr(UseStr.发电机组开机)
+        ButtonG1Stop.Text = GetStr(UseStr.发电机组停机)
+        Button18.Text = GetStr(UseStr.报警复位)
+    End Sub
+
+    ''' <summary>
+    ''' Lights the LED while the bit of BitData(word) is set, or while it is clear when reverse is
+    ''' True.
+    ''' </summary>
+    Private Sub SetLed(ByVal word As Integer, ByVal bit As Integer, ByVal pb As PictureBox, ByVal reverse As Boolean)
+        If BitByteN(BitData(word), bit) <> reverse Then
+            pb.Image = My.Resources.LED亮
+        Else
+            pb.Image = My.Resources.Green_Ulight
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the bit of BitData(word) as a closed or open switch; the Tag keeps the state shown.
+    ''' </summary>
+    Private Sub SetInput(ByVal word As Integer, ByVal bit As Integer, ByVal pb As PictureBox)
+        pb.Tag = BitByteN(BitData(word), bit)
+        If pb.Tag Then
+            pb.Image = My.Resources.开关_合
+        Else
+            pb.Image = My.Resources.开关_断
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows the bit of value as a lit or unlit LED; the Tag keeps the state shown.
+    ''' </summary>
+    Private Sub LedDisplayN1(ByVal pb As PictureBox, ByVal value As UInt16, ByVal bit As Integer)
+        pb.Tag = BitByteN(value, bit)
+        If pb.Tag Then
+            pb.Image = My.Resources.LED亮
+        Else
+            pb.Image = My.Resources.Green_Ulight
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The two output buttons show only while output 1 is set to the remote-controlled output.
+    ''' </summary>
+    Private Sub RemoteOutput(ByVal setting As Integer, ByVal btnA As Button, ByVal btnB As Button)
+        Dim remote As Boolean = (setting = Array.IndexOf(Output_C, "遥控输出"))
+        btnA.Visible = remote
+        btnB.Visible = remote
+    End Sub
+
+    ''' <summary>
+    ''' Main_BigCycle sends the command as coil 15000 + RemoteControl - 1 and then clears it.
+    ''' </summary>
+    Private Sub RemoteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click, Button12.Click, Button21.Click, Button14.Click, ButtonM1.Click, ButtonM2.Click, ButtonMO.Click, ButtonG1Start.Click, ButtonG1Stop.Click, Button18.Click
+        Select Case sender.name
+            Case Button11.Name
+                Common.ComCmd.RemoteControl = Fun05.遥控1路合闸 + 1
+            Case Button12.Name
+                Common.ComCmd.RemoteControl = Fun05.遥控分闸1 + 1
+            Case Button21.Name
+                Common.ComCmd.RemoteControl = Fun05.遥控2路合闸 + 1
+            Case Button14.Name
+                Common.ComCmd.RemoteControl = Fun05.遥控2路分闸 + 1
+            Case ButtonM1.Name
+                Common.ComCmd.RemoteControl = Fun05.S1主用状态设置 + 1
+            Case ButtonM2.Name
+                Common.ComCmd.RemoteControl = Fun05.S2主用状态设置 + 1
+            Case ButtonMO.Name
+                Common.ComCmd.RemoteControl = Fun05.自动_手动 + 1
+            Case ButtonG1Start.Name
+                Common.ComCmd.RemoteControl = Fun05.遥控发电机组开机 + 1
+            Case ButtonG1Stop.Name
+                Common.ComCmd.RemoteControl = Fun05.遥控发电机组停机 + 1
+            Case Button18.Name
+                Common.ComCmd.RemoteControl = Fun05.报警复位 + 1
+        End Select
+    End Sub
+
 
 End Class

@@ -203,6 +203,8 @@ Partial Public Class Frm_Monitor
     '98	S1逆相序
     '99	S2逆相序
     '100	两路同时合闸故障
+    '101	一路电压正常
+    '102	二路电压正常
 
     Dim UseStr_C() As String = {
         "主用",
@@ -304,7 +306,9 @@ Partial Public Class Frm_Monitor
         "QA QB并联报警",
         "S1逆相序",
         "S2逆相序",
-        "两路同时合闸故障"}
+        "两路同时合闸故障",
+        "一路电压正常",
+        "二路电压正常"}
 
     ''' <summary>
     ''' Traditional Chinese texts. They run parallel to UseStr_C and UseStr_E: the same position in
@@ -414,10 +418,12 @@ Partial Public Class Frm_Monitor
         "QA QB幷聯報警",
         "S1逆相序",
         "S2逆相序",
-        "兩路同時合閘故障"}
+        "兩路同時合閘故障",
+        "一路電壓正常",
+        "二路電壓正常"}
 
     ''' <summary>
-    ''' English texts, 100 entries, in the same order as UseStr_C and UseStr_TW. For example, index
+    ''' English texts, 102 entries, in the same order as UseStr_C and UseStr_TW. For example, index
     ''' 0 is "Master" for code 1 and index 12 is "ATS Transfer Fail" for code 13. Several entries
     ''' carry trailing or doubled spaces. A lookup that compares text exactly, rather than by index,
     ''' has to match them character for character. Entries that read the same, such as "Forced Open
@@ -524,8 +530,139 @@ Partial Public Class Frm_Monitor
         "QA QB Parallel",
         "S1 Phase SeqWrong",
         "S2 Phase SeqWrong",
-        "Simult. Dual Close"}
+        "Simult. Dual Close",
+        "1# Voltage Normal",
+        "2# Voltage Normal"}
 
+
+    ''' <summary>
+    ''' Member n - 1 is entry n of the numbered list, so it indexes UseStr_C, UseStr_TW and UseStr_E.
+    ''' </summary>
+    Enum UseStr
+        主用
+        备用
+        警告报警
+        S1电压状态
+        S1合闸指示
+        S2电压状态
+        S2合闸指示
+        市电
+        交流油机
+        直流油机
+        油机1运行异常
+        油机2运行异常
+        开关转换失败
+        开关量1严重故障输入
+        开关量2严重故障输入
+        开关量3严重故障输入
+        一路电压不平衡
+        一路电压异常
+        二路电压不平衡
+        二路电压异常
+        油机1故障
+        油机2故障
+        油机1停机失败
+        油机2停机失败
+        开关量1告警输入
+        开关量2告警输入
+        开关量3告警输入
+        可编程输入口1
+        可编程输入口2
+        可编程输入口3
+        可编程输入口4
+        可编程输入口5
+        可编程输入口6
+        可编程输入口7
+        可编程输入口8
+        可编程输入口9
+        开关脱扣
+        故障报警
+        S1负载过流警告
+        S2负载过流警告
+        强制分断警告报警
+        电池欠压警告
+        电池过压警告
+        同步失败警告
+        S1合闸失败
+        S1分闸失败
+        S2合闸失败
+        S2分闸失败
+        S1负载过流跳闸
+        S2负载过流跳闸
+        强制分断故障报警
+        S1发电机组故障
+        S2发电机组故障
+        S1开关脱扣报警
+        S2开关脱扣报警
+        同步失败故障
+        S1开关合闸状态
+        S2开关合闸状态
+        可编程输出口1
+        可编程输出口2
+        可编程输出口3
+        可编程输出口4
+        可编程输出口5
+        可编程输出口6
+        可编程输出口7
+        可编程输出口8
+        可编程输出口9
+        可编程输出口10
+        可编程输出口11
+        可编程输出口12
+        LO输出
+        NO输出
+        手动
+        自动
+        S1合闸
+        S1分闸
+        S1主用
+        报警复位
+        发电机组开机
+        发电机组停机
+        发电机组2开机
+        发电机组2待机
+        S2合闸
+        S2分闸
+        S2主用
+        温度传感器开路警告
+        BPA开关合闸状态
+        BPB开关合闸状态
+        旁路A合闸控制输出
+        旁路B合闸控制输出
+        分闸
+        主旁路开关选择
+        自投自复
+        自投不自复
+        S1_PT断线
+        S2_PT断线
+        QA_QB并联报警
+        S1逆相序
+        S2逆相序
+        两路同时合闸故障
+        一路电压正常
+        二路电压正常
+    End Enum
+
+    Private Function GetStr(ByVal index As UseStr) As String
+        Return GetDisplayStr(UseStr_C, UseStr_TW, UseStr_E, index)
+    End Function
+
+    'RealTimeData 42/44/46/48 的状态号
+    Dim Status_A_C() As String = {"S1电压正常", "S1电压异常", "S1电压瞬时异常", "S1电压瞬时正常"}
+    Dim Status_A_TW() As String = {"S1電壓正常", "S1電壓异常", "S1電壓瞬時异常", "S1電壓瞬時正常"}
+    Dim Status_A_E() As String = {"S1 Voltage Normal", "S1 Voltage Abnormal", "S1 Voltage Transient Abnormal", "S1 Voltage Transient Normal"}
+
+    Dim Status_B_C() As String = {"S2电压正常", "S2电压异常", "S2电压瞬时异常", "S2电压瞬时正常"}
+    Dim Status_B_TW() As String = {"S2電壓正常", "S2電壓异常", "S2電壓瞬時异常", "S2電壓瞬時正常"}
+    Dim Status_B_E() As String = {"S2 Voltage Normal", "S2 Voltage Abnormal", "S2 Voltage Transient Abnormal", "S2 Voltage Transient Normal"}
+
+    Dim Status_Gen_C() As String = {"发电机组停机", "发电机组开机延时", "发电机组开机", "发电机组停止延时"}
+    Dim Status_Gen_TW() As String = {"發電機組停機", "發電機組開機延時", "發電機組開機", "發電機組停止延時"}
+    Dim Status_Gen_E() As String = {"Genset Stop", "Genset Start Delay", "Genset Start", "Genset Stop Delay"}
+
+    Dim Status_ATS_C() As String = {"分闸", "S1合闸", "S2合闸", "开关转换间隔"}
+    Dim Status_ATS_TW() As String = {"分閘", "S1合閘", "S2合閘", "開關轉換間隔"}
+    Dim Status_ATS_E() As String = {"Open", "S1 Close", "S2 Close", "Transfer Interval"}
 
 #End Region
 

@@ -193,6 +193,13 @@ Module WorkMain_HAT360
                     Exit Sub
                 End If
                 SmartGen.Common.ComCmd.RModeConfig = False
+                If ReadWriteData(ModAddr, 3, Addr_ModuleInfo, ModuleInfo.总数, 0) = False Then
+                    WorkNum = 0
+                    Exit Sub
+                End If
+                SmartGen.Common.ContrMonitorSofVersion = InData(ModuleInfo.软件版本) & "." & InData(ModuleInfo.软件修订版本)
+                SmartGen.Common.ContrMonitorSofVersionDate = InData(ModuleInfo.软件发布年) & "-" & InData(ModuleInfo.软件发布月) & "-" & InData(ModuleInfo.软件发布日)
+                SmartGen.Common.ContrMonitorHardVersion = InData(ModuleInfo.硬件版本) & "." & InData(ModuleInfo.硬件修订版本)
 
             Case 4
                 If SmartGen.Common.ComCmd.RemoteControl = 0 Then
