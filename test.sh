@@ -8,7 +8,7 @@ work=$(mktemp -d)
 xvfb_pid=
 trap '[ -n "$xvfb_pid" ] && kill $xvfb_pid 2>/dev/null; rm -rf "$work"' EXIT
 
-dotnet build HAT360.sln -nologo -v q || { echo "build failed"; exit 1; }
+dotnet build HAT360.sln -nologo -v q -clp:ErrorsOnly || { echo "build failed"; exit 1; }
 mkdir -p stubs/bin
 gcc -shared -fPIC -O2 -o stubs/bin/ptyshim.so stubs/ptyshim.c -ldl || { echo "shim build failed"; exit 1; }
 

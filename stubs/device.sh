@@ -14,7 +14,7 @@ if [ ! -f "$shim" ] || [ "$here/ptyshim.c" -nt "$shim" ]; then
     gcc -shared -fPIC -O2 -o "$shim" "$here/ptyshim.c" -ldl
 fi
 if [ ! -f "$exe" ] || [ "$here/DeviceStandIn/Program.vb" -nt "$exe" ] || [ "$here/DeviceStandIn/DeviceStandIn.vbproj" -nt "$exe" ]; then
-    dotnet build "$here/DeviceStandIn/DeviceStandIn.vbproj" -nologo -v q >&2
+    dotnet build "$here/DeviceStandIn/DeviceStandIn.vbproj" -nologo -v q -clp:ErrorsOnly >&2
 fi
 
 trap 'kill $(jobs -p) 2>/dev/null; wait' EXIT

@@ -8,7 +8,6 @@ Imports HAT360
 ''' </summary>
 Public Module Support
     Private ReadOnly startLock As New Object
-    Private host As Form
     Private mainWindow As Frm_Main
     Private ReadOnly answers As New Queue(Of String)
     Private WithEvents answerer As System.Windows.Forms.Timer
@@ -26,14 +25,14 @@ Public Module Support
 
     Private Sub Start()
         SyncLock startLock
-            If host IsNot Nothing Then Return
+            If mainWindow IsNot Nothing Then Return
             Dim started As New ManualResetEvent(False)
             Dim ui As New Thread(Sub()
                                      answerer = New System.Windows.Forms.Timer With {.Interval = 100}
                                      answerer.Start()
-                                     mainWindow = New Frm_Main()
-                                     mainWindow.Show()
-                                     host = mainWindow
+                                     Dim window As New Frm_Main()
+                                     window.Show()
+                                     mainWindow = window
                                      started.Set()
                                      Application.Run()
                                  End Sub)
@@ -41,17 +40,35 @@ Public Module Support
             ui.IsBackground = True
             ui.Start()
             started.WaitOne()
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() StopUi(ui)
         End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Closes the windows on their own thread and ends its loop, so that no window is left for the
+    ''' finalizers when the test domain unloads.
+    ''' </summary>
+    Private Sub StopUi(ui As Thread)
+        Try
+            mainWindow.Invoke(Sub()
+                                  If Common.COM.IsOpen Then Common.COM.Close()
+                                  mainWindow.Close()
+                                  Application.ExitThread()
+                              End Sub)
+            ui.Join(5000)
+        Catch ex As Exception
+            Console.WriteLine("UI thread did not stop: " & ex.Message)
+        End Try
     End Sub
 
     Public Sub Ui(action As Action)
         Start()
-        host.Invoke(action)
+        mainWindow.Invoke(action)
     End Sub
 
     Public Function Ui(Of T)(f As Func(Of T)) As T
         Start()
-        Return CType(host.Invoke(f), T)
+        Return CType(mainWindow.Invoke(f), T)
     End Function
 
     ''' <summary>Evaluates cond on the UI thread until it holds, while the UI keeps running.</summary>
@@ -88,6 +105,8 @@ Public Module Support
             Answer("OK")
             Throw New InvalidOperationException("port did not open: " & port)
         End If
+        ' The first cycles (Case 1 to 3) drop pending commands and read the module info.
+        WaitFor(Function() WorkNum = 1 AndAlso Not Common.ComCmd.RModeConfig, 20000)
     End Sub
 
     ''' <summary>Closes the port through the main window and waits until the poll cycle has let go of it.</summary>
@@ -139,7 +158,7 @@ Public Module Support
     ''' <summary>MsgBox shows a MessageBoxForm; InputBox a plain Form of its own with a text box.</summary>
     Private Function IsDialog(f As Form) As Boolean
         Return f.GetType().Name = "MessageBoxForm" OrElse
-            (f.GetType() Is GetType(Form) AndAlso f IsNot host AndAlso FindAll(Of TextBox)(f).Any())
+            (f.GetType() Is GetType(Form) AndAlso FindAll(Of TextBox)(f).Any())
     End Function
 
     Private Function FindAll(Of T As Control)(parent As Control) As IEnumerable(Of T)

@@ -23,6 +23,14 @@ Public Class Frm_Main
         Controller.TreeViewEvents(e)
     End Sub
 
+    ''' <summary>
+    ''' 页面最大化显示，AutoSize 不起作用；在 Mono 下最大化的 AutoSize 子窗体会不停地重新布局，
+    ''' 消息不断，ReadWriteData 的 DoEvents 无法返回。
+    ''' </summary>
+    Private Sub Frm_Main_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
+        If Me.ActiveMdiChild IsNot Nothing Then Me.ActiveMdiChild.AutoSize = False
+    End Sub
+
     Private Sub CmbBaudRate_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbBaudRate.SelectedIndexChanged
         _BaudRate = CInt(CmbBaudRate.SelectedItem)
     End Sub
@@ -49,6 +57,8 @@ Public Class Frm_Main
             End Try
             ComCmd.isOpen = True
             Com_Err = False
+            ' 每次连接从 Case 1 开始，重新读取模块信息
+            WorkNum = 0
             Timer1.Enabled = True
         End If
         Linguister()

@@ -316,7 +316,7 @@ Public Class HAT360
             If ConIndex >= BigCon.ConfigList.Count Then Exit Sub
             ' Val gives 0 for text that does not start with a number. A value outside 0 to 65535,
             ' or a child without Value, throws and fails the whole load.
-            BigCon.ConfigList(ConIndex).IndataValue = CUShort(Val(Xmlchild.Attributes.Item("Value").Value))
+            BigCon.ConfigList(ConIndex).IndataValue = CUShort(Val(Xmlchild.Attributes("Value").Value))
 
             ConIndex += 1
         Next
