@@ -198,6 +198,29 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub ReadsTheEventLogAndClearsItAfterThePassword()
+        Using dev = Device.Start()
+            Support.Connect(dev.Port)
+            Support.Answer("OK")
+            Support.Ui(Sub() Common.ComCmd.ReadEventLog = True)
+            Assert.True(Support.WaitFor(Said("读历史记录成功"), 20000))
+            Assert.Equal({"3", "17", "5", "0"}, EventRecord.Take(4).Select(Function(r) r.EventValue))
+
+            Support.Answer("4321", "OK")
+            Support.Ui(Sub() Common.ComCmd.ClrEventLog = True)
+            Assert.True(Support.WaitFor(Said("清除历史记录失败"), 20000))
+            Assert.Equal("", dev.Output)
+
+            Support.Answer("1234", "OK")
+            Support.Ui(Sub() Common.ComCmd.ClrEventLog = True)
+            Assert.True(Support.WaitFor(Said("清除历史记录成功"), 20000))
+            Assert.Equal({"读历史记录成功", "请输入模块密码", "清除历史记录失败", "请输入模块密码", "清除历史记录成功"}, Support.DialogTexts)
+            Assert.Equal("write 10000 0", dev.Output.Trim())
+            Assert.Null(EventRecord)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SavedValuesComeBackWhenTheFileIsOpened()
         Dim file = Path.Combine(Path.GetTempPath(), "main-tests.hgm")
         Dim other = Path.ChangeExtension(file, ".xml")
