@@ -64,7 +64,7 @@ Public Class Device
         ready.Set()
     End Sub
 
-    Private Shared Function RepoRoot() As String
+    Friend Shared Function RepoRoot() As String
         ' CodeBase, not Location: the test runner may run a shadow copy of the assembly.
         Dim folder = Path.GetDirectoryName(New Uri(GetType(Device).Assembly.CodeBase).LocalPath)
         Do Until File.Exists(Path.Combine(folder, "stubs", "device.sh"))

@@ -35,11 +35,7 @@ Public Class MainTests
 
     ''' <summary>The stand-in's registers at start (stubs/registers.txt); unlisted ones read 0.</summary>
     Private Shared Function DeviceRegister(address As Integer) As UShort
-        Dim folder = Path.GetDirectoryName(New Uri(GetType(MainTests).Assembly.CodeBase).LocalPath)
-        Do Until File.Exists(Path.Combine(folder, "stubs", "registers.txt"))
-            folder = Path.GetDirectoryName(folder)
-        Loop
-        For Each line In File.ReadAllLines(Path.Combine(folder, "stubs", "registers.txt"))
+        For Each line In File.ReadAllLines(Path.Combine(Device.RepoRoot(), "stubs", "registers.txt"))
             Dim words = line.Split({" "c, vbTab}, StringSplitOptions.RemoveEmptyEntries)
             If words.Length >= 2 AndAlso words(0) = CStr(address) Then Return CUShort(words(1))
         Next
