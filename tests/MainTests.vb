@@ -21,6 +21,7 @@ Public Class MainTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Support.ForgetAnswers()
         Support.Disconnect()
         Support.Ui(Sub()
                        If Common.fr IsNot Nothing AndAlso Not Common.fr.IsDisposed Then Common.fr.Close()
@@ -191,6 +192,36 @@ Public Class MainTests
             Assert.DoesNotContain("write 32", written)
             Assert.DoesNotContain("write 34", written)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub WriteWaitsOutTheHoldAndRetriesAFailedEntry()
+        ' The port is closed (Com_Err), so every transfer fails at once.
+        Support.Answer("OK")
+        Support.Ui(Sub()
+                       Common.Com_Hold = True
+                       Common.ComCmd.WConfig = True
+                       WorkNum = 5
+                       WorkMain_HAT360.Main_BigCycle()
+                   End Sub)
+        ' On hold nothing is asked and the write stays pending; then the password step runs.
+        Assert.Empty(Support.DialogTexts)
+        Assert.True(Common.ComCmd.WConfig)
+        Support.Ui(Sub()
+                       Common.Com_Hold = False
+                       WorkNum = 5
+                       WorkMain_HAT360.Main_BigCycle()
+                   End Sub)
+        Assert.False(Common.ComCmd.WConfig)
+
+        ' A retry of the first entry, with the bar starting at 0, writes it again.
+        Support.Answer("Retry", "Cancel")
+        Assert.False(Support.Ui(Function()
+                                    Common.CancelFlag = False
+                                    BigConfig_AC.ConfigList(0).IndataValue += 1US
+                                    Return BigConfig_AC.WriteConfig(0, 100)
+                                End Function))
+        Assert.Equal({"写入数据失败", "写入数据失败", "写入数据失败"}, Support.DialogTexts)
     End Sub
 
     <Fact>

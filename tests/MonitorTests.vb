@@ -111,6 +111,46 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub AlarmLabelsTurnWhiteWhenTheAlarmsClearOrTheLinkIsLost()
+        ' No port is open, so nothing polls: the page shows the BitData set here.
+        Support.Ui(Sub() Common.Language = Common._Language.简体中文)
+        page = Assert.IsType(Of Frm_Monitor)(Support.OpenPage("Engine Status"))
+        ' Sets a warning and a fault, then ends them as the labels blink coloured.
+        Dim blinkThen = Sub(ending As Action)
+                            Support.Ui(Sub()
+                                           Common.Com_Err = False
+                                           Common.ComData_Err = False
+                                           BitData(3) = &H20
+                                           BitData(4) = 4
+                                       End Sub)
+                            Assert.True(Support.WaitFor(Function()
+                                                            If page.Label57.BackColor <> Color.Yellow Then Return False
+                                                            ending()
+                                                            Return True
+                                                        End Function))
+                        End Sub
+        Try
+            blinkThen(Sub()
+                          BitData(3) = 0
+                          BitData(4) = 0
+                      End Sub)
+            Assert.True(Support.WaitFor(Function() page.Label57.Text = "警告报警(0)" AndAlso page.Label10.Text = "故障报警(0)"))
+            Assert.Equal({Color.White, Color.White}, Ui(Function(p) {p.Label57.BackColor, p.Label10.BackColor}))
+
+            blinkThen(Sub() Common.ComData_Err = True)
+            Assert.True(Support.WaitFor(Function() Not page.Button11.Enabled))
+            Assert.Equal({Color.White, Color.White}, Ui(Function(p) {p.Label57.BackColor, p.Label10.BackColor}))
+        Finally
+            Support.Ui(Sub()
+                           Common.Com_Err = True
+                           Common.ComData_Err = True
+                           Array.Clear(BitData, 0, BitData.Length)
+                           page.Close()
+                       End Sub)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EachButtonSendsItsRemoteControlCoil()
         Using dev = Device.Start()
             Try

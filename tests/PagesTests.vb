@@ -203,6 +203,12 @@ Public Class PagesTests
         Assert.True(Support.Ui(Function() Ctl(Of CheckBox)("CheckBox3").Visible))
         ClosePage()
         Assert.Equal({5, 0, 60, 190}, Stored(BigConfig_Switch, 1, 4, 11, 12))
+
+        For Each lang In {(Common._Language.繁体中文, "開關交流供電下限", "開關交流供電上限"),
+                          (Common._Language.英文, "ATS Power Low Point", "ATS Power High Point")}
+            Open("Switch", lang.Item1)
+            Assert.Equal({lang.Item2, lang.Item3}, Support.Ui(Function() {Ctl(Of EditConfig_)("EditConfig_7").CName, Ctl(Of EditConfig_)("EditConfig_6").CName}))
+        Next
     End Sub
 
     <Fact>

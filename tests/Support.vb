@@ -129,6 +129,13 @@ Public Module Support
         End SyncLock
     End Sub
 
+    ''' <summary>Drops the answers no dialog took, so that they answer no later test's dialog.</summary>
+    Public Sub ForgetAnswers()
+        SyncLock answers
+            answers.Clear()
+        End SyncLock
+    End Sub
+
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
         Dim dialog As Form = Nothing
         For Each f As Form In Application.OpenForms

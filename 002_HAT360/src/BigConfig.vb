@@ -111,8 +111,10 @@ Public Class BigConfig
                 If Not CancelFlag Then
                     If Not ReadWriteData(0, 6, ConfigList(i).Address, ConfigList(i).IndataValue, 0) Then '当写不进去的时候
                         If MsgBox(Info(info_Text.写入数据失败), vbExclamation + vbRetryCancel) = MsgBoxResult.Retry Then
-                            ' Next adds one back, so the same entry is written again.
+                            ' Next adds one back, so the same entry is written again; the jump
+                            ' keeps i = -1 away from the progress bar.
                             i -= 1
+                            GoTo NexttoWrite
                         Else
                             Return False
                         End If

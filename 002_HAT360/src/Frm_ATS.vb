@@ -117,8 +117,8 @@ Public Class Frm_ATS
             EditConfig_5.CName = "再扣分閘延時"
             EditConfig_6.CName = "交流供電電壓下限"
             EditConfig_7.CName = "交流供電電壓上限"
-            EditConfig_6.CName = "開關交流供電下限"
-            EditConfig_7.CName = "開關交流供電上限"
+            EditConfig_6.CName = "開關交流供電上限"
+            EditConfig_7.CName = "開關交流供電下限"
             CheckBox5.Text = "無分閘轉換功能"
         Else
             GroupBox2.Text = "Basic Settings"
@@ -136,8 +136,8 @@ Public Class Frm_ATS
             EditConfig_5.CName = "Again Open Time"
             EditConfig_6.CName = "ATS Power Low Point"
             EditConfig_7.CName = "ATS Power High Point"
-            EditConfig_6.CName = "ATS Power Low Point"
-            EditConfig_7.CName = "ATS Power High Point"
+            EditConfig_6.CName = "ATS Power High Point"
+            EditConfig_7.CName = "ATS Power Low Point"
             CheckBox5.Text = "No Open Transfer Set"
         End If
     End Sub

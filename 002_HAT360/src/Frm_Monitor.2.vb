@@ -68,6 +68,8 @@ Partial Public Class Frm_Monitor
             Label58.Text = "---"
             ListBox1.Items.Clear()
             ListBox2.Items.Clear()
+            Label57.BackColor = Color.White
+            Label10.BackColor = Color.White
             ' Puts the Tag values back to False, the same state frmWatch_Load gives them.
             PictureBoxIn1.Tag = False
             PictureBoxOut1.Tag = False
@@ -264,6 +266,7 @@ Partial Public Class Frm_Monitor
 
             Else
                 Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+                Label57.BackColor = Color.White
             End If
             lstr.Clear()
             '故障报警
@@ -309,6 +312,7 @@ Partial Public Class Frm_Monitor
                 End If
             Else
                 Label10.Text = GetStr(UseStr.故障报警) & "(0)"
+                Label10.BackColor = Color.White
             End If
 
             ' Uses the same input configuration entry that chooses the transfer-mode logic above.

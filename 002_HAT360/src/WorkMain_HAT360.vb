@@ -81,10 +81,10 @@ Module WorkMain_HAT360
                 Next
 
                 '报警类型
-                If SmartGen.Common.BitByteN(BitData(0), 2) Then
-                    SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.警告报警
-                ElseIf SmartGen.Common.BitByteN(BitData(0), 1) Then
+                If SmartGen.Common.BitByteN(BitData(0), 1) Then
                     SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.停机报警
+                ElseIf SmartGen.Common.BitByteN(BitData(0), 2) Then
+                    SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.警告报警
                 Else
                     SmartGen.Common.AlarmType = SmartGen.Common._AlarmType.无报警
                 End If
@@ -311,6 +311,11 @@ Module WorkMain_HAT360
                 If SmartGen.Common.ComCmd.WConfig = False Then
                     Exit Sub
                 End If
+                ' While Com_Hold is set, WConfig stays True and the write, password step included,
+                ' is tried again the next time polling routes here.
+                If SmartGen.Common.Com_Hold Then  '用户禁止读写
+                    Exit Sub
+                End If
 
                 ' A result of 0 ends with a failure message and 2 cancels without one; any other
                 ' result goes on to the write.
@@ -330,12 +335,6 @@ Module WorkMain_HAT360
                 ReadValueFlag = False
                 SmartGen.Common.fr.Enabled = False
                 SmartGen.Common.fr.Enabled = True
-
-                ' The password step has already run here. WConfig stays True, so
-                ' ReadModulePassword runs again on the next pass that reaches this case.
-                If SmartGen.Common.Com_Hold Then  '用户禁止读写
-                    Exit Sub
-                End If
 
                 SmartGen.Common.ProgressBar.Visible = True
                 SmartGen.Common.ProgressBar.Value = 5
