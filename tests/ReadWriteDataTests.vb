@@ -1,7 +1,7 @@
 Imports System.IO.Ports
 Imports Xunit
 
-''' <summary>Common.ReadWriteData against the device stand-in.</summary>
+''' <summary>Common.ReadWriteData against the device stand-in, and the readings it brings.</summary>
 Public Class ReadWriteDataTests
     ' As the main window opens and closes the port: Com_Err is True while it is closed.
     Private Shared Sub Open(port As String)
@@ -49,10 +49,23 @@ Public Class ReadWriteDataTests
                 ' A remote-control coil, as WorkMain sends it.
                 Assert.True(Common.ReadWriteData(0, 5, 15004, 65280))
                 Assert.Equal("write 2011 230" & vbLf & "coil 15004 65280" & vbLf, d.Output.Replace(vbCr, ""))
+
+                ' 20 coils come in three bytes, the first coil in bit 0; the odd last byte is the
+                ' high byte of InData(1).
+                Assert.True(Common.ReadWriteData(0, 5, 15017, 65280))
+                Assert.True(Common.ReadWriteData(1, 1, 15000, 20))
+                Assert.Equal(&H1000US, Common.InData(0))
+                Assert.Equal(2, Common.InData(1) >> 8)
             Finally
                 Close()
             End Try
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub PressureIsSignedInEveryUnit()
+        Assert.Equal("250kPa , 2.50 bar , 36.25 psi", Common.GetPressValue(250))
+        Assert.Equal("-100kPa , -1.00 bar , -14.50 psi", Common.GetPressValue(&HFF9CUS))
     End Sub
 
     <Fact>

@@ -220,7 +220,7 @@ Public Class Common
             Return GetMonitorValue(PressValue, -1) & "kPa , " & GetMonitorValue(PressValue, -1) & " bar , " & GetMonitorValue(PressValue, -1) & " psi"
         Else
             ' e.g. 250 kPa gives 2.50 bar and 250 * 0.145 = 36.25 psi.
-            Return GetMonitorValue(PressValue, -1) & "kPa , " & Format(PressValue / 100, "0.00") & " bar , " & Format(PressValue * 0.145, "0.00") & " psi"
+            Return GetMonitorValue(PressValue, -1) & "kPa , " & Format(Cint16(PressValue) / 100, "0.00") & " bar , " & Format(Cint16(PressValue) * 0.145, "0.00") & " psi"
         End If
     End Function
     Public Shared Function GetLevelValue(ByVal LevelValue As UInt16) As String
@@ -487,8 +487,9 @@ Public Class Common
                 For i = 0 To ByteNum - 3
                     Calc_CRC(Txd(i)) : System.Windows.Forms.Application.DoEvents() '得到本次接收的校验值
                 Next
-                ' Grows InData to hold this chunk after index c; Preserve keeps earlier chunks.
-                ReDim Preserve InData(w / 2 - 1 + c)
+                ' Grows InData to hold this chunk after index c, one word per two bytes and one
+                ' for an odd last byte; Preserve keeps earlier chunks.
+                ReDim Preserve InData((w + 1) \ 2 - 1 + c)
                 If Txd(ByteNum - 2) = CRCL And Txd(ByteNum - 1) = CRCH Then
                     For i = 0 To w - 1 Step 2
                         ' Words arrive high byte first, so bytes &H01 &H2C give 300.

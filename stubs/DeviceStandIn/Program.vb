@@ -4,7 +4,8 @@ Imports System.IO.Ports
 ''' <summary>
 ''' Stand-in for the transfer-switch controller on the serial line. Answers Modbus RTU requests
 ''' addressed to 0 or 1 as Common.ReadWriteData sends them (8 bytes, CRC low byte first, words high
-''' byte first): function 3 reads registers, 6 writes one, 5 sets a remote-control coil.
+''' byte first): function 3 reads registers, 6 writes one, 5 sets a remote-control coil, 1 reads
+''' coils.
 ''' Usage: mono DeviceStandIn.exe PORT REGISTERS_FILE
 ''' </summary>
 Module Program
@@ -60,10 +61,17 @@ Module Program
                     reply(3 + i * 2) = (word >> 8) And &HFF
                     reply(4 + i * 2) = word And &HFF
                 Next
-                Dim c = Crc(reply, reply.Length - 2)
-                reply(reply.Length - 2) = c And &HFF
-                reply(reply.Length - 1) = c >> 8
-                Return reply
+                Return Sealed(reply)
+            Case 1
+                ' value is the number of coils asked for, eight to a byte from bit 0; a coil is on
+                ' when its register is not 0.
+                Dim reply((value + 7) \ 8 + 4) As Byte
+                reply(0) = request(0) : reply(1) = 1 : reply(2) = (value + 7) \ 8
+                For i = 0 To value - 1
+                    Dim word As Integer = 0
+                    If Registers.TryGetValue(address + i, word) AndAlso word <> 0 Then reply(3 + i \ 8) = reply(3 + i \ 8) Or CByte(1 << (i Mod 8))
+                Next
+                Return Sealed(reply)
             Case 6
                 Registers(address) = value
                 Say("write " & address & " " & value)
@@ -74,6 +82,14 @@ Module Program
                 Return request
         End Select
         Return Nothing
+    End Function
+
+    ''' <summary>The reply with its CRC in the last two bytes, low byte first.</summary>
+    Function Sealed(reply As Byte()) As Byte()
+        Dim c = Crc(reply, reply.Length - 2)
+        reply(reply.Length - 2) = c And &HFF
+        reply(reply.Length - 1) = c >> 8
+        Return reply
     End Function
 
     ''' <summary>Modbus CRC-16 (reflected, polynomial &amp;HA001, start &amp;HFFFF) of the first count bytes.</summary>
