@@ -5,10 +5,10 @@ set -euo pipefail
 cd "$(dirname "$0")"
 root=$(pwd)
 link=${1:-/tmp/hat360-port}
-exe=002_HAT360/src/bin/Debug/net48/HAT360.exe
+exe=HAT360/src/bin/Debug/net48/HAT360.exe
 
-if [ ! -f "$exe" ] || [ -n "$(find 001_PeltaDor/src 002_HAT360/src stubs/USB_HID_HEM.vb -newer "$exe" -type f -not -path '*/bin/*' -not -path '*/obj/*' | head -1)" ]; then
-    dotnet build 002_HAT360/src/HAT360.vbproj -nologo -v q -clp:ErrorsOnly
+if [ ! -f "$exe" ] || [ -n "$(find PeltaDor/src HAT360/src stubs/USB_HID_HEM.vb -newer "$exe" -type f -not -path '*/bin/*' -not -path '*/obj/*' | head -1)" ]; then
+    dotnet build HAT360/src/HAT360.vbproj -nologo -v q -clp:ErrorsOnly
 fi
 
 log=$(mktemp)
