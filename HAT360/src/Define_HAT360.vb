@@ -10,15 +10,15 @@ Module Define_HAT360
     ''' <summary>
     ''' 100 elements, matching JianKong.总数 = 100, so every JianKong member is a valid index.
     ''' </summary>
-    Public RealTimeData(100 - 1) As UShort
+    Public RealTimeData(JianKong.总数 - 1) As UShort
     ''' <summary>
     ''' 11 elements, one per JianKongBitData member (JianKong0 to JianKong10).
     ''' </summary>
-    Public BitData(11 - 1) As UShort
+    Public BitData(JianKongBitData.总数 - 1) As UShort
     ''' <summary>
     ''' 20 elements, matching CompanyJZ.总数 = 20.
     ''' </summary>
-    Public JZSJData(20 - 1) As UShort
+    Public JZSJData(CompanyJZ.总数 - 1) As UShort
     Public ReadValueFlag As Boolean = False
 
     Public Curve_Type As Byte

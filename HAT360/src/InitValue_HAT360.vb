@@ -8,12 +8,12 @@ Module InitValue_HAT360
     ''' same-named enum in Mod_Enum_HAT360 (AC 30, Switch 20, Gens 10, Input 24, Output 20, Module
     ''' 15). Elements not assigned below stay 0.
     ''' </summary>
-    Public InitValue_Config_AC(30 - 1) As UShort
-    Public InitValue_Config_Switch(20 - 1) As UShort
-    Public InitValue_Config_Gens(10 - 1) As UShort
-    Public InitValue_Config_Input(24 - 1) As UShort
-    Public InitValue_Config_Output(20 - 1) As UShort
-    Public InitValue_Config_Module(15 - 1) As UShort
+    Public InitValue_Config_AC(Config_AC.总数 - 1) As UShort
+    Public InitValue_Config_Switch(Config_Switch.总数 - 1) As UShort
+    Public InitValue_Config_Gens(Config_Gens.总数 - 1) As UShort
+    Public InitValue_Config_Input(Config_Input.总数 - 1) As UShort
+    Public InitValue_Config_Output(Config_Output.总数 - 1) As UShort
+    Public InitValue_Config_Module(Config_Module.总数 - 1) As UShort
     ''' <summary>
     ''' Fills the default tables, then builds the six BigConfig blocks from them. The BigConfig_*
     ''' globals stay Nothing until this has run.

@@ -63,20 +63,20 @@ Module WorkMain_HAT360
             Case 2
                 ' Eleven values from 500 go into BitData. They are copied out at once because the
                 ' next read also leaves its result in InData.
-                If ReadWriteData(ModAddr, 3, 500, 11, 0) = False Then
+                If ReadWriteData(ModAddr, 3, 500, JianKongBitData.总数, 0) = False Then
                     WorkNum = 0
                     Exit Sub
                 End If
-                For i = 0 To 11 - 1
+                For i = 0 To JianKongBitData.总数 - 1
                     BitData(i) = InData(i)
                 Next
 
                 '读取实时数据
-                If ReadWriteData(ModAddr, 3, Mod_Enum_HAT360.JianKongAddr, 100, 0) = False Then
+                If ReadWriteData(ModAddr, 3, Mod_Enum_HAT360.JianKongAddr, JianKong.总数, 0) = False Then
                     WorkNum = 0
                     Exit Sub
                 End If
-                For i = 0 To 100 - 1
+                For i = 0 To JianKong.总数 - 1
                     RealTimeData(i) = InData(i)
                 Next
 
@@ -91,11 +91,11 @@ Module WorkMain_HAT360
 
                 '读取记步数据
                 If SmartGen.Common.ComCmd.ReadJZData = True Then
-                    If ReadWriteData(ModAddr, 3, Mod_Enum_HAT360.CompanyJZAddr, 20, 0) = False Then
+                    If ReadWriteData(ModAddr, 3, Mod_Enum_HAT360.CompanyJZAddr, CompanyJZ.总数, 0) = False Then
                         WorkNum = 0
                         Exit Sub
                     End If
-                    For i = 0 To 20 - 1
+                    For i = 0 To CompanyJZ.总数 - 1
                         JZSJData(i) = InData(i)
                     Next
                 End If
@@ -209,12 +209,12 @@ Module WorkMain_HAT360
                     ' The register is 15000 + RemoteControl - 1, e.g. RemoteControl = 3 gives
                     ' 15002. While RemoteContorlFlag is 0 the value passed is Nothing; after the
                     ' first successful send every command passes 65280 (0xFF00).
-                    If ReadWriteData(ModAddr, 5, 15000 + SmartGen.Common.ComCmd.RemoteControl - 1, Nothing, 0) = False Then
+                    If ReadWriteData(ModAddr, 5, Addr_05Info + SmartGen.Common.ComCmd.RemoteControl - 1, Nothing, 0) = False Then
                         WorkNum = 0
                         Exit Sub
                     End If
                 Else
-                    If ReadWriteData(ModAddr, 5, 15000 + SmartGen.Common.ComCmd.RemoteControl - 1, 65280, 0) = False Then
+                    If ReadWriteData(ModAddr, 5, Addr_05Info + SmartGen.Common.ComCmd.RemoteControl - 1, 65280, 0) = False Then
                         WorkNum = 0
                         Exit Sub
                     End If
