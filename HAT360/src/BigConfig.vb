@@ -37,7 +37,7 @@ Public Class BigConfig
         Dim _ErrString As String = ""
 
         If ConfigList Is Nothing Then Return False
-        debugPrint("" & Me._Name, False)
+        debugPrint(Name, False)
         If limitLength > 0 And limitLength <= ConfigList.Count Then '这种情况是，虽然该Bigconfig包含的参数有m个，但由于只显示部分参数，只是有其中一部分参数需要读取，例如Gens，有48个参数，可是控制器只实现了24个
             ReadLength = limitLength
         End If
@@ -94,7 +94,7 @@ Public Class BigConfig
         If limitLength > 0 And limitLength <= ConfigList.Count Then
             WriteLength = limitLength
         End If
-        AvgPer = CDbl(AvgBar) / CDbl(WriteLength)
+        AvgPer = AvgBar / WriteLength
 
         ' Returns False on cancel or when the user declines a retry. Entries already written stay
         ' written on the device.

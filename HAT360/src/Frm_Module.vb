@@ -30,7 +30,7 @@ Public Class Frm_Module
 
     Private Sub ReadValue()
         Try
-            ComboBox3.SelectedIndex = CType(BigConfig_Module.ConfigList(2).IndataValue, Integer)    '语言
+            ComboBox3.SelectedIndex = BigConfig_Module.ConfigList(2).IndataValue    '语言
             Me.EditConfig_1.CValue = BigConfig_Module.ConfigList(1).IndataValue
             TextBox1.Text = BigConfig_Module.ConfigList(3).IndataValue          '模块密码
         Catch ex As Exception

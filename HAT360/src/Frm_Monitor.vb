@@ -1,7 +1,3 @@
-Imports System.Threading
-Imports HAT360.Base4BC
-Imports System.Net.Sockets
-
 ''' <summary>
 ''' 监控界面
 ''' </summary>

@@ -195,7 +195,7 @@ Public Class HAT360
                 ConIndex += 1
                 ' Four digits, one-based, e.g. the 12th parameter is N0012.
                 writer.WriteStartElement("N" & Format(ConIndex, "0000"))
-                writer.WriteAttributeString("Value", CUInt(C.IndataValue))
+                writer.WriteAttributeString("Value", C.IndataValue)
                 writer.WriteEndElement()
             Next
             writer.WriteEndElement()
@@ -205,7 +205,7 @@ Public Class HAT360
             For Each C As Config In BigConfig_Switch.ConfigList
                 ConIndex += 1
                 writer.WriteStartElement("N" & Format(ConIndex, "0000"))
-                writer.WriteAttributeString("Value", CUInt(C.IndataValue))
+                writer.WriteAttributeString("Value", C.IndataValue)
                 writer.WriteEndElement()
             Next
             writer.WriteEndElement()
@@ -216,7 +216,7 @@ Public Class HAT360
             For Each C As Config In BigConfig_Gens.ConfigList
                 ConIndex += 1
                 writer.WriteStartElement("N" & Format(ConIndex, "0000"))
-                writer.WriteAttributeString("Value", CUInt(C.IndataValue))
+                writer.WriteAttributeString("Value", C.IndataValue)
                 writer.WriteEndElement()
             Next
             writer.WriteEndElement()
@@ -226,7 +226,7 @@ Public Class HAT360
             For Each C As Config In BigConfig_Input.ConfigList
                 ConIndex += 1
                 writer.WriteStartElement("N" & Format(ConIndex, "0000"))
-                writer.WriteAttributeString("Value", CUInt(C.IndataValue))
+                writer.WriteAttributeString("Value", C.IndataValue)
                 writer.WriteEndElement()
             Next
             writer.WriteEndElement()
@@ -237,7 +237,7 @@ Public Class HAT360
             For Each C As Config In BigConfig_Output.ConfigList
                 ConIndex += 1
                 writer.WriteStartElement("N" & Format(ConIndex, "0000"))
-                writer.WriteAttributeString("Value", CUInt(C.IndataValue))
+                writer.WriteAttributeString("Value", C.IndataValue)
                 writer.WriteEndElement()
             Next
             writer.WriteEndElement()
@@ -247,7 +247,7 @@ Public Class HAT360
             For Each C As Config In BigConfig_Module.ConfigList
                 ConIndex += 1
                 writer.WriteStartElement("N" & Format(ConIndex, "0000"))
-                writer.WriteAttributeString("Value", CUInt(C.IndataValue))
+                writer.WriteAttributeString("Value", C.IndataValue)
                 writer.WriteEndElement()
             Next
             writer.WriteEndElement()

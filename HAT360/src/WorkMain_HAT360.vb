@@ -6,10 +6,7 @@ Module WorkMain_HAT360
     ''' 主任务循环：完成与模块的通讯
     ''' </summary>
     Public Sub Main_BigCycle()
-        Dim i, p As Integer
-        Dim ptrData As UInt32
-        Dim usData8 As Byte
-        Dim rxd As ReadPWResult
+        Dim i As Integer
 
         ' WorkNum is increased before dispatch, so a case that sets WorkNum = N hands over to Case
         ' N+1 on the next call. Setting 0 after a failure therefore runs Case 1, which drops every
@@ -537,7 +534,6 @@ Module WorkMain_HAT360
                         Exit Sub
                 End Select
 
-                ptrData = SmartGen.Common.ComCmd.WriteJZData
                 ' Entries equal to &HFFFF are skipped in both modes. With JZAddrUsed, entry i goes
                 ' to the low 16 bits of JZAddrDataBuf(i). Otherwise entries go to consecutive
                 ' registers from the low 16 bits of WriteJZData, e.g. a start of 4096 puts entry 2

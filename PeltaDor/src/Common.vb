@@ -276,13 +276,13 @@ Public Class Common
             Debug.Print(msg)
             Try
                 If FileLen(exFile) > 524288 Then
-                    FileCopy(exFile, exFile & Format(Now, "yyyyMMddHHmmss").ToString & ".txt")
+                    FileCopy(exFile, exFile & Format(Now, "yyyyMMddHHmmss") & ".txt")
                     System.IO.File.Create(exFile).Close()
                 End If
                 System.IO.File.AppendAllText(exFile, msg & vbCrLf)
                 If System.IO.File.Exists(logFile) Then
                     If FileLen(logFile) > 524288 Then
-                        FileCopy(logFile, logFile & Format(Now, "yyyyMMddHHmmss").ToString & ".txt")
+                        FileCopy(logFile, logFile & Format(Now, "yyyyMMddHHmmss") & ".txt")
                         System.IO.File.Create(logFile).Close()
                     End If
                     System.IO.File.AppendAllText(logFile, msg & vbCrLf)
@@ -306,7 +306,7 @@ Public Class Common
                     ' Past 512 KiB the log is copied to a name with a timestamp appended after
                     ' ".txt", then emptied before the message is appended.
                     If FileLen(logFile) > 524288 Then
-                        FileCopy(logFile, logFile & Format(Now, "yyyyMMddHHmmss").ToString & ".txt")
+                        FileCopy(logFile, logFile & Format(Now, "yyyyMMddHHmmss") & ".txt")
                         System.IO.File.Create(logFile).Close()
                     End If
                     System.IO.File.AppendAllText(logFile, msg & vbCrLf)
@@ -369,7 +369,7 @@ Public Class Common
 
     Public Shared Function ReadWriteData(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As Integer, ByVal DataLeng As UInt16, Optional ByVal ByteNum As UInt16 = 0) As Boolean
         debugPrint("#############880 波特率" & COM.BaudRate & "停止位" & COM.StopBits)
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteData功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteData功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng)
         Dim i As UInt16, Txd() As Byte, c As UInt16, w As UInt16, YqLen As UInt16
         Dim DI As Byte, J As Int16, Flg As Boolean
         Dim LTemp As UInt16
