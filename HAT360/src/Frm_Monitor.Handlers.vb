@@ -70,7 +70,7 @@ Partial Public Class Frm_Monitor
             ListBox2.Items.Clear()
             Label57.BackColor = Color.White
             Label10.BackColor = Color.White
-            ' Puts the Tag values back to False, the same state frmWatch_Load gives them.
+            ' Puts the Tag values back to False, the same state Frm_Monitor_Load gives them.
             PictureBoxIn1.Tag = False
             PictureBoxOut1.Tag = False
         Else
@@ -350,7 +350,7 @@ Partial Public Class Frm_Monitor
     ''' Handles PicLed1 and PicLed3 only, so one of the two cases always matches. The tooltip text
     ''' does not depend on the LED image that is currently shown.
     ''' </summary>
-    Private Sub PicLed2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseEnter, PicLed3.MouseEnter
+    Private Sub PicLed_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseEnter, PicLed3.MouseEnter
         Dim str As String = ""
         ' Reading .name on an Object is late-bound and relies on Option Strict being off.
         Select Case sender.name
@@ -362,15 +362,15 @@ Partial Public Class Frm_Monitor
         End Select
         ToolTip1.SetToolTip(sender, str)
     End Sub
-    Private Sub PicLed4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseLeave, PicLed3.MouseLeave
+    Private Sub PicLed_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseLeave, PicLed3.MouseLeave
         ToolTip1.Hide(sender)
     End Sub
 
     ''' <summary>
-    ''' Stops the monitor polling that frmWatch_Load turned on. These two must stay paired, or
+    ''' Stops the monitor polling that Frm_Monitor_Load turned on. These two must stay paired, or
     ''' polling continues after the form is gone.
     ''' </summary>
-    Private Sub frmWatch_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Monitor_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Common.ComCmd.ReadMonitorData = False
     End Sub
 
@@ -378,7 +378,7 @@ Partial Public Class Frm_Monitor
     ''' The Timer ticks on the UI thread, so the first tick cannot run before Load returns. The
     ''' order of the steps here therefore does not race with Timer1_Tick.
     ''' </summary>
-    Private Sub frmWatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Monitor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         PictureBoxIn1.Tag = False
         PictureBoxOut1.Tag = False
